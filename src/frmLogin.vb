@@ -221,6 +221,13 @@ Friend Class frmLogin
     End Function
 
     Private Function GetWebImage(ImgeTag As HtmlElement) As Image
+        Try
+            Using wc As New Net.WebClient
+                Return Image.FromStream(New IO.MemoryStream(wc.DownloadData(ImgeTag.GetAttribute("src"))))
+            End Using
+        Catch ex As Exception
+            Return Nothing
+        End Try
     End Function
 
 End Class

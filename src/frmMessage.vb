@@ -139,7 +139,7 @@ Friend Class frmMessage
         Next
     End Sub
 
-    Private Sub Button2_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button2_Click(sender As System.Object, e As System.EventArgs) Handles Button2.Click
         Try
             DateTimePicker1.Value = DateTimePicker1.Value.AddSeconds(Val(txtSecond.Text))
         Catch ex As Exception
@@ -513,10 +513,10 @@ Friend Class frmMessage
     End Sub
 
     Private Sub Button4_Click(sender As System.Object, e As System.EventArgs) Handles Button4.Click
-
+        DataGridView1.Rows.Clear()
     End Sub
 
     Private Sub Button6_Click(sender As System.Object, e As System.EventArgs) Handles Button6.Click
-        DataGridView1.Rows.Clear()
+
     End Sub
 End Class
