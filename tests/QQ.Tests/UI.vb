@@ -1,0 +1,120 @@
+Imports System.IO
+Imports System.Net
+Imports System.Reflection
+Imports System.Runtime.ExceptionServices
+Imports System.Threading
+Imports App = 邦宁QQ专版定时发送器
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs every test body on one UI thread, as the program's forms (My.Forms default instances) live on
+''' one thread, with the chat stand-in serving on port 8766.
+''' </summary>
+Friend Module UI
+    Friend Const Port As Integer = 8766
+    Private ctl As Control
+
+    Friend ReadOnly Property Msg As App.frmMessage
+        Get
+            Return App.My.MyProject.Forms.frmMessage
+        End Get
+    End Property
+
+    Friend ReadOnly Property Login As App.frmLogin
+        Get
+            Return App.My.MyProject.Forms.frmLogin
+        End Get
+    End Property
+
+    Friend Sub Run(body As Action)
+        If ctl Is Nothing Then
+            Dim ready As New ManualResetEvent(False)
+            Dim t As New Thread(Sub()
+                                    ' The chat stand-in and chromium end with this thread (pdeathsig).
+                                    Dim dir As String = AppDomain.CurrentDomain.BaseDirectory
+                                    Process.Start("setpriv", "--pdeathsig TERM mono """ & Path.Combine(dir, "webqq.exe") & """ " & Port)
+                                    Environment.SetEnvironmentVariable("MONO_BROWSER_ENGINE", "webkit")
+                                    Environment.SetEnvironmentVariable("SASHULIN_CHROMIUM_FLAGS", "--host-resolver-rules=MAP w.qq.com 127.0.0.1:" & Port)
+                                    ctl = New Control
+                                    ctl.CreateControl()
+                                    ready.Set()
+                                    Application.Run()
+                                End Sub)
+            t.SetApartmentState(ApartmentState.STA)
+            t.IsBackground = True
+            t.Start()
+            ready.WaitOne()
+            For i As Integer = 1 To 50
+                Try
+                    Chat("/sent")
+                    Exit For
+                Catch ex As WebException
+                    Thread.Sleep(200)
+                End Try
+            Next
+        End If
+        Dim err As Exception = Nothing
+        ctl.Invoke(Sub()
+                       Try
+                           body()
+                       Catch ex As Exception
+                           err = ex
+                       End Try
+                   End Sub)
+        If err IsNot Nothing Then ExceptionDispatchInfo.Capture(err).Throw()
+    End Sub
+
+    ''' <summary>
+    ''' Pumps the UI thread until the condition holds or the seconds run out.
+    ''' </summary>
+    Friend Function WaitFor(cond As Func(Of Boolean), Optional seconds As Integer = 20) As Boolean
+        Dim till As Date = Date.Now.AddSeconds(seconds)
+        Do Until cond() OrElse Date.Now > till
+            Application.DoEvents()
+            Thread.Sleep(50)
+        Loop
+        Return cond()
+    End Function
+
+    ''' <summary>
+    ''' Runs act on the next modal window once it shows (a message box, a dialog form, a file dialog).
+    ''' </summary>
+    Friend Sub OnModal(act As Action(Of Form))
+        Dim before As List(Of Form) = Application.OpenForms.Cast(Of Form).ToList
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               Dim f As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Modal AndAlso x.Visible AndAlso Not before.Contains(x))
+                               If f Is Nothing Then Return
+                               t.Stop()
+                               act(f)
+                           End Sub
+        t.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Types a path into the open file dialog and presses its Open/Save button.
+    ''' </summary>
+    Friend Sub ChooseFile(f As Form, fileName As String)
+        Dim dlg As Object = GetType(CommonDialog).GetNestedType("DialogForm", BindingFlags.NonPublic).GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
+        CType(Field(dlg, "fileNameComboBox", GetType(FileDialog)), ComboBox).Text = fileName
+        CType(Field(dlg, "openSaveButton", GetType(FileDialog)), Button).PerformClick()
+    End Sub
+
+    Friend Function Field(o As Object, name As String, Optional t As Type = Nothing) As Object
+        Return If(t, o.GetType()).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(o)
+    End Function
+
+    ''' <summary>
+    ''' Raises a protected On... event method, as a user's click on the control would.
+    ''' </summary>
+    Friend Sub Raise(o As Object, method As String, e As EventArgs)
+        o.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(o, New Object() {e})
+    End Sub
+
+    Friend Function Chat(path As String) As String
+        Using wc As New WebClient With {.Encoding = Text.Encoding.UTF8}
+            Return wc.DownloadString("http://127.0.0.1:" & Port & path)
+        End Using
+    End Function
+End Module
