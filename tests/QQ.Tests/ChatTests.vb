@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Threading
 
 ''' <summary>
-''' Login, sending, the schedule and the forced-offline stop, through frmLogin and frmMessage with the
+''' Login, sending and the schedule, through frmLogin and frmMessage with the
 ''' chat stand-in, chromium and the browser engine stand-in running.
 ''' </summary>
 Public Class ChatTests
@@ -16,13 +16,9 @@ Public Class ChatTests
     End Function
 
     <Fact>
-    Public Sub LoginSendScheduleAndKick()
+    Public Sub LoginSendAndSchedule()
         Run(Sub()
-                Login.Show()
-                Assert.True(WaitFor(Function() (Login.ChromeWebBrowser1.EvaluateScript("document.readyState") & "") = "complete"))
-                Assert.False(Login.IsLogin())
-                Chat("/scan?nick=" & Uri.EscapeDataString("小美"))
-                Assert.True(WaitFor(Function() Msg.Visible AndAlso Msg.ListView2.Items.Count > 0, 40))
+                EnsureLogin()
                 Assert.Equal("小美", Msg.lbName.Text)
                 Dim names = File.ReadAllLines(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "contacts.txt")).Select(Function(l) l.Split("|"c)(1))
                 Assert.Equal(names.OrderBy(Function(n) n), Msg.ListView2.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).OrderBy(Function(n) n))
@@ -71,16 +67,31 @@ Public Class ChatTests
                 Assert.Equal("刷新好友列表完成", Msg.lbMessage.Text)
                 Assert.Equal(names.Count, Msg.ListView2.Items.Count)
 
-                ' Forced offline while running: the next tick stops the run and tells the user.
+            End Sub)
+    End Sub
+End Class
+
+''' <summary>
+''' Runs last (collections run by name): its message box stays open, since closing it restarts the process.
+''' </summary>
+Public Class WhileRunningKickTests
+
+    <Fact>
+    Public Sub KickedWhileRunningStopsTheRun()
+        Run(Sub()
+                EnsureLogin()
+                Msg.TabControl1.SelectedTab = Msg.TabPage1
+                Msg.TabControl2.SelectedTab = Msg.TabPage4
                 Msg.txtFriendName.Text = "张三"
+                Msg.txtMessage.Text = "在吗"
+                Msg.Button1.PerformClick()
+                Msg.TabControl2.SelectedTab = Msg.TabPage5
                 Msg.txtMessage.Text = "一小时后"
                 Msg.DateTimePicker1.Value = Date.Now.AddHours(1)
                 Msg.btnAddGrid.PerformClick()
                 Msg.btnRun.PerformClick()
                 Chat("/kick")
             End Sub)
-        ' The tick shows its message box; the test looks at the window behind it and leaves the box open,
-        ' since closing it restarts the process.
         Dim box As Form = Nothing
         For i As Integer = 1 To 100
             Run(Sub() box = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Modal AndAlso f.Visible))
@@ -89,10 +100,10 @@ Public Class ChatTests
         Next
         Assert.NotNull(box)
         Run(Sub()
+                Assert.Equal("检测到您已经掉线,点击确定重新登录", Field(box, "msgbox_text"))
                 Assert.Equal("帐号在另一地点登录，您已被迫下线。", Msg.lbMessage.Text)
                 Assert.Equal("停止运行", Msg.Label10.Text)
                 Assert.False(Msg.TimerRun.Enabled)
-                Msg.DataGridAll.Rows.Clear()
             End Sub)
     End Sub
 End Class

@@ -1,4 +1,5 @@
 Imports System.IO
+Imports Xunit.Abstractions
 Imports System.Net
 Imports System.Reflection
 Imports System.Runtime.ExceptionServices
@@ -6,6 +7,15 @@ Imports System.Threading
 Imports App = 邦宁QQ专版定时发送器
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+<Assembly: TestCollectionOrderer("QQ.Tests.ByName", "QQ.Tests")>
+
+Public Class ByName
+    Implements ITestCollectionOrderer
+
+    Public Function OrderTestCollections(collections As IEnumerable(Of ITestCollection)) As IEnumerable(Of ITestCollection) Implements ITestCollectionOrderer.OrderTestCollections
+        Return collections.OrderBy(Function(c) c.DisplayName)
+    End Function
+End Class
 
 ''' <summary>
 ''' Runs every test body on one UI thread, as the program's forms (My.Forms default instances) live on
@@ -26,6 +36,21 @@ Friend Module UI
             Return App.My.MyProject.Forms.frmLogin
         End Get
     End Property
+
+    Private loggedIn As Boolean
+
+    ''' <summary>
+    ''' Opens the login window and logs in by the stand-in's phone scan, once for all tests.
+    ''' </summary>
+    Friend Sub EnsureLogin()
+        If loggedIn Then Return
+        Login.Show()
+        Assert.True(WaitFor(Function() (Login.ChromeWebBrowser1.EvaluateScript("document.readyState") & "") = "complete"))
+        Assert.False(Login.IsLogin())
+        Chat("/scan?nick=" & Uri.EscapeDataString("小美"))
+        Assert.True(WaitFor(Function() Msg.Visible AndAlso Msg.ListView2.Items.Count > 0, 40))
+        loggedIn = True
+    End Sub
 
     Friend Sub Run(body As Action)
         If ctl Is Nothing Then
