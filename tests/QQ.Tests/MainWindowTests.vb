@@ -24,23 +24,10 @@ Public Class MainWindowTests
         Raise(grid, "OnCellContentClick", New DataGridViewCellEventArgs(4, row))
     End Sub
 
-    ''' <summary>
-    ''' Shows the main window on its first tab pages, with the schedule stopped and empty.
-    ''' </summary>
-    Private Sub Start(Optional page As TabPage = Nothing)
-        EnsureLogin()
-        Msg.Show()
-        Msg.TabControl1.SelectedTab = Msg.TabPage1
-        Msg.TabControl2.SelectedTab = Msg.TabPage5
-        Msg.btnStop.PerformClick()
-        Msg.DataGridAll.Rows.Clear()
-        Msg.TabControl1.SelectedTab = If(page, Msg.TabPage1)
-    End Sub
-
     <Fact>
     Public Sub PickRecipients()
         Run(Sub()
-                Start()
+                ShowMain()
                 Dim first As String = Msg.ListView2.Items(0).Text, second As String = Msg.ListView2.Items(1).Text
                 Msg.CheckBox1.Checked = False
                 Msg.Button5.PerformClick()
@@ -64,7 +51,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub ScheduleRefusesBadRowsMovesTheTimeAndDeletes()
         Run(Sub()
-                Start()
+                ShowMain()
                 AddRow("", "你好", Date.Now.AddHours(1))
                 Assert.Equal("未选择好友！", Msg.lbMessage.Text)
                 AddRow("张三", "", Date.Now.AddHours(1))
@@ -101,7 +88,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub RunSendsDueRowsRepeatsAndStops()
         Run(Sub()
-                Start()
+                ShowMain()
                 Msg.btnRun.PerformClick()
                 Assert.Equal("列表中没有需要发送的信息!!", Msg.lbMessage.Text)
 
@@ -134,7 +121,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub MessageOptionsRefuseEmptyOrBadValues()
         Run(Sub()
-                Start(Msg.TabPage2)
+                ShowMain(Msg.TabPage2)
                 Msg.TxtSetTimeRep.Text = " "
                 Msg.ChkSetTimeRep.Checked = True
                 Assert.False(Msg.ChkSetTimeRep.Checked)
@@ -166,7 +153,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub HistoryDeletesARowAndClears()
         Run(Sub()
-                Start(Msg.TabPage3)
+                ShowMain(Msg.TabPage3)
                 Msg.Button4.PerformClick()
                 Msg.AddToAllGrid("张三", "一", "成功")
                 Msg.AddToAllGrid("李四", "二", "失败")
@@ -196,7 +183,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub AboutHelpAndGroupOpenAndClose()
         Run(Sub()
-                Start()
+                ShowMain()
                 Dim seen As New List(Of Form)
                 Dim helpText As String = ""
                 Dim pictures As Integer = 0
@@ -224,7 +211,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub TrayHidesRestoresAndOffersItsMenu()
         Run(Sub()
-                Start()
+                ShowMain()
                 ' Minimising needs a window manager, which Xvfb has none of; closing takes the same way to the tray.
                 Msg.Close()
                 Assert.False(Msg.Visible)
@@ -248,7 +235,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub ExitAsksAndNoKeepsRunning()
         Run(Sub()
-                Start()
+                ShowMain()
                 Dim question As String = ""
                 OnModal(Sub(f)
                             question = Field(f, "msgbox_text")
@@ -263,7 +250,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub EmoticonListOpensAndCloses()
         Run(Sub()
-                Start()
+                ShowMain()
                 Msg.btnBQ.PerformClick()
                 Assert.True(Msg.PanelBQ.Visible)
                 Msg.Button3.PerformClick()

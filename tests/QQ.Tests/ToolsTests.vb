@@ -69,12 +69,7 @@ Public Class ToolsTests
     Public Sub ExportThenImportGivesTheSameRows()
         Dim xls As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".xls")
         Run(Sub()
-                EnsureLogin()
-                Msg.Show()
-                Msg.TabControl1.SelectedTab = Msg.TabPage1
-                Msg.TabControl2.SelectedTab = Msg.TabPage5
-                Msg.btnStop.PerformClick()
-                Msg.DataGridAll.Rows.Clear()
+                ShowMain()
                 Msg.导出消息列表为ExcelToolStripMenuItem.PerformClick()
                 Assert.Equal("当前列表无数据!!", Msg.lbMessage.Text)
 
@@ -124,8 +119,7 @@ Public Class ToolsTests
         Next
         wb.SaveAs(xls)
         Run(Sub()
-                Msg.Show()
-                Msg.DataGridAll.Rows.Clear()
+                ShowMain()
                 Dim report As String = ""
                 OnModal(Sub(f)
                             ChooseFile(f, xls)

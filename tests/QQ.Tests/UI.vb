@@ -52,6 +52,19 @@ Friend Module UI
         loggedIn = True
     End Sub
 
+    ''' <summary>
+    ''' Shows the main window on its first tab pages, with the schedule stopped and empty.
+    ''' </summary>
+    Friend Sub ShowMain(Optional page As TabPage = Nothing)
+        EnsureLogin()
+        Msg.Show()
+        Msg.TabControl1.SelectedTab = Msg.TabPage1
+        Msg.TabControl2.SelectedTab = Msg.TabPage5
+        Msg.btnStop.PerformClick()
+        Msg.DataGridAll.Rows.Clear()
+        Msg.TabControl1.SelectedTab = If(page, Msg.TabPage1)
+    End Sub
+
     Friend Sub Run(body As Action)
         If ctl Is Nothing Then
             Dim ready As New ManualResetEvent(False)
