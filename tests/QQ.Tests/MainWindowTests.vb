@@ -25,6 +25,20 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub StartShowsTheAgreementFirst()
+        Run(Sub()
+                Dim seen As Form = Nothing
+                OnModal(Sub(f)
+                            seen = f
+                            CType(f, App.Draft).btnOk.PerformClick()
+                        End Sub)
+                Raise(New App.My.MyApplication, "OnStartup", New ApplicationServices.StartupEventArgs(New ObjectModel.ReadOnlyCollection(Of String)({})))
+                Assert.IsType(Of App.Draft)(seen)
+                Assert.False(seen.Visible)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub PickRecipients()
         Run(Sub()
                 ShowMain()
