@@ -19,11 +19,12 @@ End Class
 
 ''' <summary>
 ''' Runs every test body on one UI thread, as the program's forms (My.Forms default instances) live on
-''' one thread, with the chat stand-in serving on port 8766.
+''' one thread, with the chat stand-in serving on a free port.
 ''' </summary>
 Friend Module UI
-    Friend Const Port As Integer = 8766
+    Friend ReadOnly Port As Integer = FreePort()
     Private ctl As Control
+    Private uiError As Exception
 
     Friend ReadOnly Property Msg As App.frmMessage
         Get
@@ -45,7 +46,7 @@ Friend Module UI
     Friend Sub EnsureLogin()
         If loggedIn Then Return
         Login.Show()
-        Assert.True(WaitFor(Function() (Login.ChromeWebBrowser1.EvaluateScript("document.readyState") & "") = "complete"))
+        Assert.True(WaitFor(Function() (Login.ChromeWebBrowser1.EvaluateScript("document.readyState == 'complete' && location.host") & "") = "w.qq.com"))
         Assert.False(Login.IsLogin())
         Chat("/scan?nick=" & Uri.EscapeDataString("小美"))
         Assert.True(WaitFor(Function() Msg.Visible AndAlso Msg.ListView2.Items.Count > 0, 40))
@@ -69,20 +70,36 @@ Friend Module UI
         If ctl Is Nothing Then
             Dim ready As New ManualResetEvent(False)
             Dim t As New Thread(Sub()
-                                    ' The chat stand-in and chromium end with this thread (pdeathsig).
-                                    Dim dir As String = AppDomain.CurrentDomain.BaseDirectory
-                                    Process.Start("setpriv", "--pdeathsig TERM mono """ & Path.Combine(dir, "webqq.exe") & """ " & Port)
-                                    Environment.SetEnvironmentVariable("MONO_BROWSER_ENGINE", "webkit")
-                                    Environment.SetEnvironmentVariable("SASHULIN_CHROMIUM_FLAGS", "--host-resolver-rules=MAP w.qq.com 127.0.0.1:" & Port)
-                                    ctl = New Control
-                                    ctl.CreateControl()
-                                    ready.Set()
-                                    Application.Run()
+                                    Try
+                                        Dim c As New Control
+                                        c.CreateControl()
+                                        ' The chat stand-in and chromium end with this thread (pdeathsig).
+                                        Dim dir As String = AppDomain.CurrentDomain.BaseDirectory
+                                        Process.Start("setpriv", "--pdeathsig TERM mono """ & Path.Combine(dir, "webqq.exe") & """ " & Port)
+                                        Environment.SetEnvironmentVariable("MONO_BROWSER_ENGINE", "webkit")
+                                        Environment.SetEnvironmentVariable("SASHULIN_CHROMIUM_FLAGS", "--host-resolver-rules=MAP w.qq.com 127.0.0.1:" & Port)
+                                        ctl = c
+                                    Catch ex As Exception
+                                        uiError = ex
+                                    Finally
+                                        ready.Set()
+                                    End Try
+                                    If ctl Is Nothing Then Return
+                                    ' An exception from a timer tick leaves Application.Run: keep the loop, fail the test.
+                                    Do
+                                        Try
+                                            Application.Run()
+                                            Exit Do
+                                        Catch ex As Exception
+                                            uiError = ex
+                                        End Try
+                                    Loop
                                 End Sub)
             t.SetApartmentState(ApartmentState.STA)
             t.IsBackground = True
             t.Start()
-            ready.WaitOne()
+            ready.WaitOne(TimeSpan.FromMinutes(1))
+            If ctl Is Nothing Then Throw New InvalidOperationException("the UI thread could not start", uiError)
             For i As Integer = 1 To 50
                 Try
                     Chat("/sent")
@@ -93,13 +110,16 @@ Friend Module UI
             Next
         End If
         Dim err As Exception = Nothing
-        ctl.Invoke(Sub()
-                       Try
-                           body()
-                       Catch ex As Exception
-                           err = ex
-                       End Try
-                   End Sub)
+        Dim done As IAsyncResult = ctl.BeginInvoke(Sub()
+                                                       Try
+                                                           body()
+                                                       Catch ex As Exception
+                                                           err = ex
+                                                       End Try
+                                                   End Sub)
+        If Not done.AsyncWaitHandle.WaitOne(TimeSpan.FromMinutes(3)) Then err = New TimeoutException("the UI thread did not answer", uiError)
+        If err Is Nothing Then err = uiError
+        uiError = Nothing
         If err IsNot Nothing Then ExceptionDispatchInfo.Capture(err).Throw()
     End Sub
 
@@ -108,11 +128,12 @@ Friend Module UI
     ''' </summary>
     Friend Function WaitFor(cond As Func(Of Boolean), Optional seconds As Integer = 20) As Boolean
         Dim till As Date = Date.Now.AddSeconds(seconds)
-        Do Until cond() OrElse Date.Now > till
+        Do Until cond()
+            If Date.Now > till Then Return False
             Application.DoEvents()
             Thread.Sleep(50)
         Loop
-        Return cond()
+        Return True
     End Function
 
     ''' <summary>
@@ -149,6 +170,13 @@ Friend Module UI
     Friend Sub Raise(o As Object, method As String, e As EventArgs)
         o.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(o, New Object() {e})
     End Sub
+
+    Private Function FreePort() As Integer
+        Dim l As New Sockets.TcpListener(IPAddress.Loopback, 0)
+        l.Start()
+        FreePort = CType(l.LocalEndpoint, IPEndPoint).Port
+        l.Stop()
+    End Function
 
     Friend Function Chat(path As String) As String
         Using wc As New WebClient With {.Encoding = Text.Encoding.UTF8}
