@@ -6,10 +6,10 @@ Class Draft
     End Sub
 
     ''' <summary>
-    ''' Sets no DialogResult, so a ShowDialog caller gets Cancel, same as declining.
+    ''' Gives a ShowDialog caller OK; declining or closing the window gives Cancel.
     ''' </summary>
     Private Sub btnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOk.Click
-
+        Me.DialogResult = DialogResult.OK
         Me.Close()
 
     End Sub

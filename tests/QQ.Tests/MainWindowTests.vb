@@ -27,14 +27,20 @@ Public Class MainWindowTests
     <Fact>
     Public Sub StartShowsTheAgreementFirst()
         Run(Sub()
-                Dim seen As Form = Nothing
-                OnModal(Sub(f)
-                            seen = f
-                            CType(f, App.Draft).btnOk.PerformClick()
-                        End Sub)
-                Raise(New App.My.MyApplication, "OnStartup", New ApplicationServices.StartupEventArgs(New ObjectModel.ReadOnlyCollection(Of String)({})))
-                Assert.IsType(Of App.Draft)(seen)
-                Assert.False(seen.Visible)
+                ' Declining ends the program; agreeing starts it.
+                For Each agree As Boolean In {False, True}
+                    Dim seen As Form = Nothing
+                    OnModal(Sub(f)
+                                seen = f
+                                Dim d As App.Draft = CType(f, App.Draft)
+                                If agree Then d.btnOk.PerformClick() Else d.btnNotOk.PerformClick()
+                            End Sub)
+                    Dim args As New ApplicationServices.StartupEventArgs(New ObjectModel.ReadOnlyCollection(Of String)({}))
+                    Raise(New App.My.MyApplication, "OnStartup", args)
+                    Assert.IsType(Of App.Draft)(seen)
+                    Assert.False(seen.Visible)
+                    Assert.Equal(Not agree, args.Cancel)
+                Next
             End Sub)
     End Sub
 
