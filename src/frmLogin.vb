@@ -32,8 +32,8 @@ Friend Class frmLogin
         Timer1.Enabled = True
     End Sub
     Private Sub frmLogin_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing this window ends the whole process, not just this form.
-        Environment.Exit(0)
+        ' Closing this window ends the whole process, not just this form; an exit call (a restart) ends it itself.
+        If e.CloseReason <> CloseReason.ApplicationExitCall Then Environment.Exit(0)
     End Sub
     Private Sub ChromeWebBrowser1_BrowserDocumentCompleted(sender As Object, e As EventArgs) Handles ChromeWebBrowser1.BrowserDocumentCompleted
         ' This is a shared property, so it turns off the cross-thread check for every control in

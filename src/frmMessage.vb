@@ -165,7 +165,7 @@ Friend Class frmMessage
             lbMessage.Text = sss
             MessageBox.Show("检测到您已经掉线,点击确定重新登录", "提示", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Application.Restart()
-
+            Exit Sub
         End If
         Dim rr As New Random
         TimerRun.Enabled = False
@@ -254,6 +254,8 @@ Friend Class frmMessage
     End Sub
 
     Private Sub frmMessage_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+        ' Only the user's close goes to the tray; an exit, a restart or a shutdown closes the window.
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         Me.WindowState = FormWindowState.Minimized
         Me.Hide()
         NotifyIcon1.ShowBalloonTip(2000) 'Show a balloon tip to explain that the app is still running.

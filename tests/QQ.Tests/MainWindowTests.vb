@@ -238,6 +238,13 @@ Public Class MainWindowTests
                 Assert.False(Msg.IsDisposed)
                 Raise(Msg.NotifyIcon1, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
                 Assert.True(Msg.Visible)
+                ' An exit call (the restart after going offline) closes the windows: no tray, no end of the process.
+                For Each f As Form In {Msg, Login}
+                    Dim exiting As New FormClosingEventArgs(CloseReason.ApplicationExitCall, False)
+                    Raise(f, "OnFormClosing", exiting)
+                    Assert.False(exiting.Cancel)
+                Next
+                Assert.True(Msg.Visible)
 
                 Dim seen As New List(Of Form)
                 For Each item As ToolStripMenuItem In {Msg.注册ToolStripMenuItem, Msg.加入QQToolStripMenuItem1}
