@@ -110,7 +110,7 @@ Friend Class frmLogin
         Try
             If IsLogin() Then
                 ' Disabled before the DoEvents and Sleep calls so the tick cannot re-enter. An
-                ' exception after this point leaves polling stopped.
+                ' exception after this point turns polling on again, so a later tick tries again.
                 Timer1.Enabled = False
                 Me.Hide()
                 Application.DoEvents()
@@ -135,6 +135,7 @@ Friend Class frmLogin
                 ShuaFriend()
             End If
         Catch ex As Exception
+            Timer1.Enabled = True
         End Try
     End Sub
     Friend Function IsLogin() As Boolean

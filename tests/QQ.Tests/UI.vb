@@ -46,9 +46,17 @@ Friend Module UI
     Friend Sub EnsureLogin()
         If loggedIn Then Return
         Login.Show()
+        Login.Timer1.Enabled = False
         Assert.True(WaitFor(Function() (Login.ChromeWebBrowser1.EvaluateScript("document.readyState == 'complete' && location.host") & "") = "w.qq.com"))
         Assert.False(Login.IsLogin())
         Chat("/scan?nick=" & Uri.EscapeDataString("小美"))
+        ' The friend list comes after the logged-in view: the first try fails and a later tick lists the contacts.
+        Assert.True(WaitFor(Function() Login.IsLogin()))
+        Login.ChromeWebBrowser1.ExecuteScript("document.getElementById('friend_groupList').id = 'later'")
+        Login.Timer1.Enabled = True
+        Assert.True(WaitFor(Function() Msg.Visible))
+        Assert.Equal(0, Msg.ListView2.Items.Count)
+        Login.ChromeWebBrowser1.ExecuteScript("document.getElementById('later').id = 'friend_groupList'")
         Assert.True(WaitFor(Function() Msg.Visible AndAlso Msg.ListView2.Items.Count > 0, 40))
         loggedIn = True
     End Sub
