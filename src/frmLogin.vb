@@ -54,7 +54,7 @@ Friend Class frmLogin
             ' Backslashes are escaped before quotes so the added escapes are not doubled; it's
             ' becomes it\'s inside the single-quoted script string.
             message = message.Replace("\", "\\").Replace("'", "\'")
-            message = message.Replace(vbCrLf, "\n")
+            message = message.Replace(vbCrLf, "\n").Replace(vbCr, "\n").Replace(vbLf, "\n")
             message = message.Replace("[微笑]", "[Smile]").Replace("[撇嘴]", "[Grimace]").Replace("[色]", "[Drool]").Replace("[发呆]", "[Scowl]").Replace("[得意]", "[CoolGuy]")
             message = message.Replace("[流泪]", "[Sob]").Replace("[害羞]", "[Shy]").Replace("[闭嘴]", "[Silent]").Replace("[睡]", "[Sleep]").Replace("[大哭]", "[Cry]")
             message = message.Replace("[尴尬]", "[Awkward]").Replace("[发怒]", "[Angry]").Replace("[调皮]", "[Tongue]").Replace("[呲牙]", "[Grin]").Replace("[惊讶]", "[Surprise]")

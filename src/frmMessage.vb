@@ -271,6 +271,7 @@ Friend Class frmMessage
         Try
 
             xl = CreateObject("Excel.Application") '创建新的对象
+            xl.Quit()
 
             xl = Nothing 'xl赋值为空
 
