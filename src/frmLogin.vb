@@ -79,7 +79,6 @@ Friend Class frmLogin
                 ' marker.
                 If (Fri(iii).InnerText & "").Contains(na) Then
 
-                    Dim Naquan As String = "document.getElementById('" & Fri(iii).GetAttribute("id") & "').click()"
                     ChromeWebBrowser1.ExecuteScript("document.getElementById('" & Fri(iii).GetAttribute("id") & "').click()")
 
                     Dim xinxi As String = ""
@@ -93,8 +92,7 @@ Friend Class frmLogin
                         luo = "络"
                         dingshi = "定时消息"
                     End If
-                    Dim text As String = "document.getElementById('chat_textarea').value = '" & message & xinxi & bnw & luo & dingshi & "';void(0);"
-                    ChromeWebBrowser1.ExecuteScript(text)
+                    ChromeWebBrowser1.ExecuteScript("document.getElementById('chat_textarea').value = '" & message & xinxi & bnw & luo & dingshi & "';void(0);")
                     Thread.Sleep(500)
                     Application.DoEvents()
                     ChromeWebBrowser1.ExecuteScript("document.getElementById('send_chat_btn').click()")
@@ -185,7 +183,7 @@ Friend Class frmLogin
             Dim g_list As HtmlElement = doc.Document.GetElementById("g_list")
             Dim lis As HtmlElementCollection = g_list.Document.GetElementsByTagName("li")
 
-            For Each element As HtmlElement In li
+            For Each element As HtmlElement In lis
                 If element.GetAttribute("_type") = "group" Then
                     Fri.Add(element)
                     Dim img As Image = GetWebImage(element.GetElementsByTagName("img")(0))
@@ -221,10 +219,10 @@ Friend Class frmLogin
         Return ""
     End Function
 
-    Private Function GetWebImage(ImgeTag As HtmlElement) As Image
+    Private Function GetWebImage(ImageTag As HtmlElement) As Image
         Try
             Using wc As New Net.WebClient
-                Return Image.FromStream(New IO.MemoryStream(wc.DownloadData(ImgeTag.GetAttribute("src"))))
+                Return Image.FromStream(New IO.MemoryStream(wc.DownloadData(ImageTag.GetAttribute("src"))))
             End Using
         Catch ex As Exception
             Return Nothing
