@@ -52,7 +52,7 @@ Friend Class frmMessage
 
         ' Several recipients are kept in one string joined by "♀". A name containing that
         ' character would be split into two sends.
-        Dim ss() As String = txtFriendName.Text.ToString.Split("♀")
+        Dim ss() As String = txtFriendName.Text.Split("♀")
         For Each sr As String In ss
             If frmLogin.SendMessage(sr, txtMessage.Text) Then
                 lbMessage.Text = "发送到[" & sr & "]成功"
@@ -159,15 +159,14 @@ Friend Class frmMessage
     Private Sub TimerRun_Tick(sender As System.Object, e As System.EventArgs) Handles TimerRun.Tick
         ' A non-empty result stops the run, shows that text, and restarts the application once the
         ' dialog is closed.
-        Dim sss As String = frmLogin.Get_diao
-        If sss <> "" Then
+        Dim offline As String = frmLogin.Get_diao
+        If offline <> "" Then
             btnStop.PerformClick()
-            lbMessage.Text = sss
+            lbMessage.Text = offline
             MessageBox.Show("检测到您已经掉线,点击确定重新登录", "提示", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Application.Restart()
             Exit Sub
         End If
-        Dim rr As New Random
         TimerRun.Enabled = False
         Application.DoEvents()
         Dim zt As String = ""
