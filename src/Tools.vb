@@ -134,7 +134,7 @@ Namespace Global.cwber
         ''' <summary>
         ''' Writes a header row and one row per grid row of the text columns; "" asks for the file.
         ''' </summary>
-        Public Function DataGridViewToEcxel(ByVal fileName As String, ByVal grid As DataGridView) As Boolean
+        Public Function DataGridViewToExcel(ByVal fileName As String, ByVal grid As DataGridView) As Boolean
             Errors = ""
             If fileName = "" Then
                 Dim ShowF As New SaveFileDialog
@@ -170,7 +170,7 @@ Namespace Global.cwber
         ''' Adds the sheet's rows to the grid; a row with an empty cell or a send time that is no date
         ''' is skipped.
         ''' </summary>
-        Public Function EcxelToDataGridView(ByVal fileName As String, ByVal grid As DataGridView) As Boolean
+        Public Function ExcelToDataGridView(ByVal fileName As String, ByVal grid As DataGridView) As Boolean
             Errors = ""
             Dim cols As List(Of DataGridViewColumn) = TextColumns(grid)
             Dim xl As Object = CreateObject("Excel.Application")

@@ -3,7 +3,7 @@ Imports cwber
 Friend Class frmMessage
 
     ''' <summary>
-    ''' This is the in-memory send queue, filled from the grid by UpateGrid. Grid changes made while
+    ''' This is the in-memory send queue, filled from the grid by UpdateGrid. Grid changes made while
     ''' the timer runs are not picked up, which is why adding, importing and deleting are refused
     ''' while it runs.
     ''' </summary>
@@ -108,7 +108,7 @@ Friend Class frmMessage
         DataGridAll.Rows(Addfs).Cells(1).Value = txtFriendName.Text
         DataGridAll.Rows(Addfs).Cells(2).Value = DateTimePicker1.Value.ToString("yyyy-MM-dd HH:mm:ss")
         DataGridAll.Rows(Addfs).Cells(3).Value = txtMessage.Text
-        ' This status text must match the filter in UpateGrid, or the row is never queued.
+        ' This status text must match the filter in UpdateGrid, or the row is never queued.
         DataGridAll.Rows(Addfs).Cells("typ").Value = "待发送"
 
         lbMessage.Text = "点击[开始运行]按钮后生效"
@@ -121,7 +121,7 @@ Friend Class frmMessage
     ''' 把符合条件的行添加到内部列表，准备发送
     ''' </summary>
     ''' <remarks></remarks>
-    Friend Sub UpateGrid()
+    Friend Sub UpdateGrid()
         ll.Clear()
         Dim i As Integer
         For i = 0 To DataGridAll.Rows.Count - 1
@@ -230,7 +230,7 @@ Friend Class frmMessage
         End If
 
         Me.Label10.Text = "正在运行"
-        UpateGrid()
+        UpdateGrid()
         TimerRun.Enabled = True
         lbMessage.Text = "已开始运行!!"
     End Sub
@@ -296,7 +296,7 @@ Friend Class frmMessage
             Exit Sub
         End If
         Dim ts As New Tools
-        If ts.DataGridViewToEcxel("", Me.DataGridAll) = False Then
+        If ts.DataGridViewToExcel("", Me.DataGridAll) = False Then
             MessageBox.Show("已跳过了错误行：" & ts.Errors & "！")
             Exit Sub
         End If
@@ -324,7 +324,7 @@ Friend Class frmMessage
 
 
         Dim ts As New Tools
-        If ts.EcxelToDataGridView(ShowF.FileName, Me.DataGridAll) = False Then
+        If ts.ExcelToDataGridView(ShowF.FileName, Me.DataGridAll) = False Then
             MessageBox.Show("已跳过了错误行：" & ts.Errors & "！")
             Exit Sub
         End If
